@@ -11,9 +11,9 @@ Partial Class help
 	End Sub
 	Public Sub HelpLinks()
 		For Each item As System.Web.Routing.Route In System.Web.Routing.RouteTable.Routes
-			' Removing the request path leaves the site base, so route "orders/{*pathInfo}"
+			' The host and the application path make the site base, so route "orders/{*pathInfo}"
 			' becomes base + "/orders/help", shown as the link text too.
-			Dim link As String = HttpUtility.HtmlEncode(HttpContext.Current.Request.Url.tostring().Replace(HttpContext.Current.Request.Path,"") & "/" & item.Url.Replace("{*pathInfo}","") & "help")
+			Dim link As String = HttpUtility.HtmlEncode(HttpContext.Current.Request.Url.GetLeftPart(UriPartial.Authority) & HttpContext.Current.Request.ApplicationPath.TrimEnd("/"c) & "/" & item.Url.Replace("{*pathInfo}","") & "help")
 			Response.write("<a target=""_blank"" href="""& link & """>"& link & "</a><br>" & vbCrLf & vbtab)
 		Next
 	End Sub
